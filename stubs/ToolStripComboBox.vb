@@ -1,0 +1,23 @@
+' Stand-in for System.Windows.Forms.ToolStripComboBox, used by Form1 in its place. Mono's class
+' never raises LostFocus: inside a drop-down menu its box gets no focus events. This one raises it
+' when the menu that holds it closes after the box was clicked, which is when the user leaves the
+' box. A disabled box takes no clicks, so it does not raise it.
+Public Class ToolStripComboBox
+    Inherits System.Windows.Forms.ToolStripComboBox
+
+    Public Sub New()
+        AddHandler ComboBox.MouseDown, AddressOf BoxEntered
+    End Sub
+
+    Private Sub BoxEntered(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Dim menu As ToolStripDropDown = CType(Owner, ToolStripDropDown)
+        RemoveHandler menu.Closed, AddressOf BoxLeft
+        AddHandler menu.Closed, AddressOf BoxLeft
+    End Sub
+
+    Private Sub BoxLeft(ByVal sender As Object, ByVal e As ToolStripDropDownClosedEventArgs)
+        RemoveHandler CType(sender, ToolStripDropDown).Closed, AddressOf BoxLeft
+        OnLostFocus(EventArgs.Empty)
+    End Sub
+
+End Class
