@@ -507,8 +507,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub AllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllToolStripMenuItem.Click
-        ' This tests the Current item, not the All item, so both checks always flip together.
-        If CurrentToolStripMenuItem.CheckState = CheckState.Unchecked Then
+        If AllToolStripMenuItem.CheckState = CheckState.Unchecked Then
             AllToolStripMenuItem.Checked = True
             CurrentToolStripMenuItem.Checked = True
             Me.TopMost = True
