@@ -49,14 +49,14 @@ Public Class SerialPort
         Try
             Do
                 Dim n As Integer = CType(stream, IO.FileStream).Read(chunk, 0, chunk.Length)
-                If n <= 0 Then Exit Do
+                If n <= 0 OrElse stream IsNot input Then Exit Do
                 Dim ready As Boolean
                 SyncLock waiting
                     waiting.AddRange(chunk.Take(n))
                     ready = waiting.Count >= ReceivedBytesThreshold
                 End SyncLock
                 If ready Then RaiseEvent DataReceived(Me, Nothing)
-            Loop While stream Is input
+            Loop
         Catch ex As IO.IOException
         Catch ex As ObjectDisposedException
         End Try
