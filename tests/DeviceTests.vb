@@ -68,17 +68,21 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
-    Public Sub MeterTwoShowsItsFramesOnlyWhileOpen()
+    Public Sub ExtraMetersShowTheirFramesOnlyWhileOpen()
         Answer()
         Send(2, 0, 77)
         Threading.Thread.Sleep(200)
         Assert.False(Read(Function(forms) forms.Form3.Visible))
         Assert.Equal(0.0, Read(Function(forms) forms.Form3.G))
         Click(Function(forms) forms.Form1.Voltmeter2ToolStripMenuItem)
+        Click(Function(forms) forms.Form1.Voltmeter3ToolStripMenuItem)
+        Click(Function(forms) forms.Form1.Voltmeter4ToolStripMenuItem)
         SendOkk()
         Send(2, 1, 4)
-        Assert.True(Eventually(Function(forms) forms.Form3.Controls("Label1").Text = "26v"))
-        Assert.Equal(26.0, Read(Function(forms) forms.Form3.C))
+        Send(4, 0, 75)
+        Send(8, 2, 10)
+        Assert.True(Eventually(Function(forms) forms.Form7.Controls("Label1").Text = "52.2v"))
+        Assert.Equal({"26v", "7.5v"}, Read(Function(forms) {forms.Form3.Controls("Label1").Text, forms.Form5.Controls("Label1").Text}))
     End Sub
 
     <Fact>
