@@ -52,7 +52,7 @@ Public Class Form1
                 ' fresh frame instead of the tail of this one.
                 SerialPort1.DiscardInBuffer()   ' !!! обязательная процедура, освобождения от лишних данных
                 Z = Nothing
-                ' Frames shorter than 3 bytes return before the Invoke, so DoUpdate is not called
+                ' Frames shorter than 3 bytes return before the BeginInvoke, so DoUpdate is not called
                 ' for them.
                 If X < 3 Then Exit Sub
                 For I = 0 To X - 1
@@ -68,8 +68,9 @@ Public Class Form1
             End Try
         End If
         ' DataReceived runs on a worker thread, so the control updates in DoUpdate must be
-        ' marshalled to the UI thread. Invoke blocks this thread until DoUpdate returns.
-        Invoke(New EventHandler(AddressOf DoUpdate))
+        ' marshalled to the UI thread. BeginInvoke does not wait for DoUpdate, so closing the port
+        ' on the UI thread cannot deadlock with this thread.
+        BeginInvoke(New EventHandler(AddressOf DoUpdate))
     End Sub
     Public Sub DoUpdate(ByVal sender As Object, ByVal e As EventArgs)
 

@@ -105,6 +105,14 @@ Public Class DeviceTests
     Public Sub ExitWritesOneThenClosesThePortAndTheWindow()
         Answer()
         Dim meter As Form = Read(Function(forms) forms.Form1)
+        ' A frame read while the windows' thread is busy must not hold the port's thread, or the
+        ' port's Close on the windows' thread would wait for it forever.
+        Dim passed As New Threading.ManualResetEvent(False)
+        AddHandler CType(meter, Form1).SerialPort1.DataReceived, Sub(s, e) passed.Set()
+        Assert.True(Read(Function(forms)
+                             Send(1, 0, 50)
+                             Return passed.WaitOne(2000)
+                         End Function))
         Run(Sub(forms) forms.Form1.Close())
         Assert.True(Threading.SpinWait.SpinUntil(Function() Written.EndsWith("1"), 2000))
         Assert.True(Read(Function(forms) forms.Form1.SerialPort1.IsOpen AndAlso meter.Visible))
