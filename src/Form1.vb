@@ -13,16 +13,16 @@ Public Class Form1
     Dim buffer() As Byte
     Public T As Integer = 0
     Public CC As Integer = 1
-    Dim ZZZ As Integer = 0
+    Dim portClosed As Integer = 0
 
     Public strList As String
     Public strList2 As String
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The first close request is cancelled: "1" is written to the device, and Timer3 closes
-        ' the port about a second later and calls Close again with ZZZ set to 1. This also applies
-        ' to the Close in Form1_Load when no ports are found.
-        If ZZZ = 0 Then
+        ' the port about a second later and calls Close again with portClosed set to 1. This also
+        ' applies to the Close in Form1_Load when no ports are found.
+        If portClosed = 0 Then
             If SerialPort1.IsOpen Then SerialPort1.Write(Hex(1))
             e.Cancel = True
             Timer3.Enabled = True
@@ -455,12 +455,12 @@ Public Class Form1
         If comOpen Then SerialPort1.Write(Hex(10))
     End Sub
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
-        ' Timer3 runs only from the first cancelled close. ZZZ = 1 lets the following Close pass
-        ' through FormClosing.
+        ' Timer3 runs only from the first cancelled close. portClosed = 1 lets the following Close
+        ' pass through FormClosing.
         If SerialPort1.IsOpen Then SerialPort1.DiscardInBuffer()   ' !!! обязательная процедура, освобождения от лишних данных
         If SerialPort1.IsOpen Then SerialPort1.Close()
         Timer3.Enabled = False
-        ZZZ = 1
+        portClosed = 1
         Me.Close()
     End Sub
 

@@ -92,7 +92,7 @@ Public Class Form3
     Public buffer() As Byte
     Public T2 As Integer = 0
     Private CC As Integer = 1
-    Private ZZZ As Integer = 0
+    Private portClosed As Integer = 0
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' This handler never turns the timer back on, so each Enabled = True gives exactly one

@@ -12,7 +12,7 @@ Public Class Form5
     Public buffer() As Byte
     Public T3 As Integer = 0
     Dim CC As Integer = 1
-    Dim ZZZ As Integer = 0
+    Dim portClosed As Integer = 0
     Public strList3 As String
 
 

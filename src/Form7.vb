@@ -18,7 +18,7 @@ Public Class Form7
     Public buffer() As Byte
     Public T4 As Integer = 0
     Dim CC As Integer = 1
-    Dim ZZZ As Integer = 0
+    Dim portClosed As Integer = 0
     Public strList4 As String
 
    
