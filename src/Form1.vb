@@ -2,14 +2,14 @@ Public Class Form1
     Public C As Double
     Dim G As Double
     Dim F As Double
-    Dim G0 As Double
+    Dim meterCode As Double
     Dim J As Double
     Dim A As Integer  ' - текущая ширина Label1
     Dim B As Integer  ' - координаты X Label1
     Dim D As Integer  ' - предыдущая ширина Label1 для смещения
     Dim H As Double = 1024
     Dim comOpen As Boolean
-    Dim Z As String
+    Dim frameText As String
     Dim buffer() As Byte
     Public T As Integer = 0
     Public CC As Integer = 1
@@ -51,16 +51,16 @@ Public Class Form1
                 ' Bytes that arrive after the read are dropped, so the next event starts on a
                 ' fresh frame instead of the tail of this one.
                 SerialPort1.DiscardInBuffer()   ' !!! обязательная процедура, освобождения от лишних данных
-                Z = Nothing
+                frameText = Nothing
                 ' Frames shorter than 3 bytes return before the BeginInvoke, so DoUpdate is not called
                 ' for them.
                 If X < 3 Then Exit Sub
                 For I = 0 To X - 1
-                    ' Z holds the frame as text only to detect the "okk" reply in DoUpdate.
-                    Z = Z & Chr(buffer(I))
+                    ' frameText holds the frame as text only to detect the "okk" reply in DoUpdate.
+                    frameText = frameText & Chr(buffer(I))
                 Next
 
-                G0 = buffer(0) '- для определения режима: off - 0, 1 шт. - 1, 2 шт. - 2, 4 шт. - 4, 8 шт. - 8
+                meterCode = buffer(0) '- для определения режима: off - 0, 1 шт. - 1, 2 шт. - 2, 4 шт. - 4, 8 шт. - 8
                 G = buffer(1)  '- для определения напряжения
             Catch ex As Exception
                 MsgBox("Read . . . " & ex.Message)
@@ -77,7 +77,7 @@ Public Class Form1
         ' "okk" ends the Timer2 polling and turns all meters green. Timer1 acts as a watchdog:
         ' disabling and re-enabling restarts its 400 ms countdown, and if no further "okk" arrives
         ' in time, Timer1_Tick marks everything disconnected.
-        If Z = "okk" Then
+        If frameText = "okk" Then
             Timer2.Enabled = False
             Me.BackColor = Color.GreenYellow
             Me.TextBox1.BackColor = Color.FromArgb(219, 255, 125)
@@ -98,9 +98,9 @@ Public Class Form1
         ' 400 ms.
         If Me.BackColor <> Color.GreenYellow Then Exit Sub
 
-        ' G0 = 1 updates this form. G0 of 2, 4 or 8 forwards the frame to Form3, Form5 or Form7.
-        ' Any other value is ignored.
-        If G0 = 1 Then
+        ' meterCode = 1 updates this form. meterCode of 2, 4 or 8 forwards the frame to Form3, Form5
+        ' or Form7. Any other value is ignored.
+        If meterCode = 1 Then
 
             ' The bit width comes from the menu check state, not from the frame.
             If ADC8bitToolStripMenuItem.CheckState = CheckState.Checked Then
@@ -245,7 +245,7 @@ Public Class Form1
                 Form9.Label22.Enabled = False
             End If
 
-        ElseIf G0 = 2 Then
+        ElseIf meterCode = 2 Then
             ' The frame reaches Form3 only while Form3 is visible; otherwise it is dropped.
             ' Form3's timer picks up G and buffer.
             If Form3.Visible = True Then
@@ -254,14 +254,14 @@ Public Class Form1
                 Form3.Timer1.Enabled = True
             End If
 
-        ElseIf G0 = 4 Then
+        ElseIf meterCode = 4 Then
             If Form5.Visible = True Then
                 Form5.G = G
                 Form5.buffer = buffer
                 Form5.Timer1.Enabled = True
             End If
 
-        ElseIf G0 = 8 Then
+        ElseIf meterCode = 8 Then
             If Form7.Visible = True Then
                 Form7.G = G
                 Form7.buffer = buffer

@@ -4,14 +4,14 @@ Public Class Form3
     ''' G holds the raw reading in tenths of a volt and C the same value in volts, so C = G / 10. F
     ''' and H keep the max and min in volts, and J keeps their difference in tenths.
     ''' </summary>
-    Public C, F, G, G0, J As Double
+    Public C, F, G, meterCode, J As Double
     Private A, B, D As Integer
     ''' <summary>
     ''' H starts above any reading (10-bit tops out at 1023, or 102.3v), so the first tick always
     ''' sets the min. F starts at 0, so any positive reading sets the max.
     ''' </summary>
     Private H As Double = 1024
-    Private Z As String
+    Private frameText As String
 
     Private Sub AlwaysOnTopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlwaysOnTopToolStripMenuItem.Click
         If AlwaysOnTopToolStripMenuItem.CheckState = CheckState.Unchecked Then

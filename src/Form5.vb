@@ -1,14 +1,14 @@
 Public Class Form5
     'Voltmeter 3
     Public C As Double
-    Public F, G, G0, J As Double
+    Public F, G, meterCode, J As Double
     Private A, B, D As Integer
     ''' <summary>
     ''' Starts above any reading so the first one becomes the minimum; F starts at 0 so the first
     ''' positive reading becomes the maximum.
     ''' </summary>
     Private H As Double = 1024
-    Dim Z As String
+    Dim frameText As String
     Public buffer() As Byte
     Public T3 As Integer = 0
     Dim CC As Integer = 1

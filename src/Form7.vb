@@ -4,7 +4,7 @@ Public Class Form7
     Public C As Double
     Public F As Double
     Public G As Double
-    Public G0 As Double
+    Public meterCode As Double
     Public J As Double
     Dim A As Integer
     Dim B As Integer
@@ -13,7 +13,7 @@ Public Class Form7
     ''' Starts above any reading, so the first reading always becomes the minimum.
     ''' </summary>
     Dim H As Double = 1024
-    Dim Z As String
+    Dim frameText As String
 
     Public buffer() As Byte
     Public T4 As Integer = 0
