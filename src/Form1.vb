@@ -11,7 +11,7 @@ Public Class Form1
     Dim comOpen As Boolean
     Dim frameText As String
     Dim buffer() As Byte
-    Public T As Integer = 0
+    Public listCount As Integer = 0
     Public CC As Integer = 1
     Dim portClosed As Integer = 0
 
@@ -108,8 +108,8 @@ Public Class Form1
                 ' when the reading changes, newest first. The 8-bit header is added before the
                 ' first entry only.
                 If G <> (C * 10) Then
-                    If T = 0 Then strList = "---------- 8 bit ----------" & strList
-                    T = T + 1
+                    If listCount = 0 Then strList = "---------- 8 bit ----------" & strList
+                    listCount = listCount + 1
                     strList = TimeOfDay & "  -  " & G / 10 & " " & strList
                 End If
                 C = G / 10
@@ -166,8 +166,8 @@ Public Class Form1
                 ' This logs a change the same way as the 8-bit branch, with a 10-bit header before
                 ' the first entry.
                 If G <> (C * 10) Then
-                    If T = 0 Then strList = "--------- 10 bit ---------" & strList
-                    T = T + 1
+                    If listCount = 0 Then strList = "--------- 10 bit ---------" & strList
+                    listCount = listCount + 1
                     strList = TimeOfDay & "  -  " & G / 10 & " " & strList
                 End If
                 C = G / 10
@@ -346,7 +346,7 @@ Public Class Form1
         Form2.Show()
         ListToolStripMenuItem.Enabled = False
         Form2.TextBox1.Text = strList
-        Form2.Text = "List . . . " & T
+        Form2.Text = "List . . . " & listCount
     End Sub
 
     Private Sub ADC10bitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ADC10BitToolStripMenuItem.Click

@@ -85,12 +85,12 @@ Public Class Form3
         ShowListToolStripMenuItem.Enabled = False
         ' The list is copied only when opened; Timer1_Tick does not refresh it.
         Form4.TextBox1.Text = strList2
-        Form4.Text = "List 2 . . . " & T2
+        Form4.Text = "List 2 . . . " & listCount2
 
 
     End Sub
     Public buffer() As Byte
-    Public T2 As Integer = 0
+    Public listCount2 As Integer = 0
     Private CC As Integer = 1
     Private portClosed As Integer = 0
 
@@ -104,11 +104,11 @@ Public Class Form3
             ' C still holds the previous reading here, so only changed values are logged. Entries
             ' are prepended, newest first, and the header goes in before the first entry only.
             If G <> C * 10 Then
-                If T2 = 0 Then
+                If listCount2 = 0 Then
                     strList2 = "---------- 8 bit ----------" & strList2
                 End If
 
-                T2 = T2 + 1
+                listCount2 = listCount2 + 1
                 strList2 = TimeOfDay & "  -  " & (G / 10) & " " & strList2
 
             End If
@@ -179,11 +179,11 @@ Public Class Form3
 
             If G <> C * 10 Then
 
-                If T2 = 0 Then
+                If listCount2 = 0 Then
                     strList2 = "--------- 10 bit ---------" & strList2
                 End If
 
-                T2 = T2 + 1
+                listCount2 = listCount2 + 1
                 strList2 = TimeOfDay & "  -  " & (G / 10) & " " & strList2
             End If
 

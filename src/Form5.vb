@@ -10,7 +10,7 @@ Public Class Form5
     Private H As Double = 1024
     Dim frameText As String
     Public buffer() As Byte
-    Public T3 As Integer = 0
+    Public listCount3 As Integer = 0
     Dim CC As Integer = 1
     Dim portClosed As Integer = 0
     Public strList3 As String
@@ -78,7 +78,7 @@ Public Class Form5
         ' The list window gets a copy made at opening; later ticks do not refresh it from this
         ' form.
         Form6.TextBox1.Text = strList3
-        Form6.Text = "List 3 . . . " & T3
+        Form6.Text = "List 3 . . . " & listCount3
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -90,8 +90,8 @@ Public Class Form5
             ' the newest is first and the header added before the first entry stays at the oldest
             ' end.
             If (G <> (C * 10)) Then
-                If (T3 = 0) Then strList3 = "---------- 8 bit ----------" & strList3
-                T3 = T3 + 1
+                If (listCount3 = 0) Then strList3 = "---------- 8 bit ----------" & strList3
+                listCount3 = listCount3 + 1
                 strList3 = TimeOfDay & "  -  " & (G / 10) & " " & strList3
             End If
             C = G / 10
@@ -143,8 +143,8 @@ Public Class Form5
 
 
             If (G <> (C * 10)) Then
-                If (T3 = 0) Then strList3 = "--------- 10 bit ---------" & strList3
-                T3 = T3 + 1
+                If (listCount3 = 0) Then strList3 = "--------- 10 bit ---------" & strList3
+                listCount3 = listCount3 + 1
                 strList3 = TimeOfDay & "  -  " & (G / 10) & " " & strList3
             End If
             C = G / 10

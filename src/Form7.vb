@@ -16,7 +16,7 @@ Public Class Form7
     Dim frameText As String
 
     Public buffer() As Byte
-    Public T4 As Integer = 0
+    Public listCount4 As Integer = 0
     Dim CC As Integer = 1
     Dim portClosed As Integer = 0
     Public strList4 As String
@@ -89,10 +89,10 @@ Public Class Form7
 
     Private Sub ShowListToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ShowListToolStripMenuItem.Click
         Form8.Show()
-        ' Disabled once the list is shown; the list's title carries the entry count T4.
+        ' Disabled once the list is shown; the list's title carries the entry count listCount4.
         ShowListToolStripMenuItem.Enabled = False
         Form8.TextBox1.Text = strList4
-        Form8.Text = "List 4 . . . " & CStr(T4)
+        Form8.Text = "List 4 . . . " & CStr(listCount4)
 
     End Sub
 
@@ -107,10 +107,10 @@ Public Class Form7
             If G <> C * 10 Then
                 ' Entries are prepended, newest first, so this header, written before the first
                 ' entry, stays at the bottom of the list.
-                If T4 = 0 Then
+                If listCount4 = 0 Then
                     strList4 = "---------- 8 bit ----------" & strList4
                 End If
-                T4 = T4 + 1
+                listCount4 = listCount4 + 1
                 strList4 = TimeOfDay & "  -  " & CStr(G / 10) & " " & strList4
 
             End If
@@ -166,10 +166,10 @@ Public Class Form7
             End If
 
             If G <> C * 10 Then
-                If T4 = 0 Then
+                If listCount4 = 0 Then
                     strList4 = "--------- 10 bit ---------" & strList4
                 End If
-                T4 = T4 + 1
+                listCount4 = listCount4 + 1
                 strList4 = TimeOfDay & "  -  " & CStr(G / 10) & " " & strList4
 
             End If

@@ -29,7 +29,7 @@ Public Class DeviceTests
         Assert.Equal({"102.3v", "12.3v", "90v"}, Read(Function(forms) {forms.Form1.Label2.Text, forms.Form1.Label3.Text, forms.Form1.Label8.Text}))
         Dim log As String = Read(Function(forms) forms.Form1.strList)
         Assert.Matches("^\S+  -  102\.3 \S+  -  12\.3 --------- 10 bit ---------$", log)
-        Assert.Equal(2, Read(Function(forms) forms.Form1.T))
+        Assert.Equal(2, Read(Function(forms) forms.Form1.listCount))
     End Sub
 
     <Fact>
