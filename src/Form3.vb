@@ -124,7 +124,7 @@ Public Class Form3
 
             ' The label auto-sizes, so it is shifted left by however much it grew to keep its
             ' right edge fixed. For example, width 90 to 110 with X at 92 moves X to 72.
-            Label1.Location = New Point((B - (A - D)), 0)
+            Label1.Location = New Point(B - (A - D), 0)
 
             If F < C Then
                 F = C
@@ -133,7 +133,7 @@ Public Class Form3
                 A = Label2.Size.Width
                 B = Label2.Location.X
 
-                Label2.Location = New Point((B - (A - D)), 12)
+                Label2.Location = New Point(B - (A - D), 12)
             End If
 
             If H > C Then
@@ -143,7 +143,7 @@ Public Class Form3
                 A = Label3.Size.Width
                 B = Label3.Location.X
 
-                Label3.Location = New Point((B - (A - D)), 50)
+                Label3.Location = New Point(B - (A - D), 50)
             End If
 
 
@@ -154,7 +154,7 @@ Public Class Form3
             B = Label8.Location.X
 
 
-            Label8.Location = New Point((B - (A - D)), 12)
+            Label8.Location = New Point(B - (A - D), 12)
 
 
         Else
@@ -195,7 +195,7 @@ Public Class Form3
             B = Label1.Location.X
 
 
-            Label1.Location = New Point((B - (A - D)), 0)
+            Label1.Location = New Point(B - (A - D), 0)
 
             If F < C Then
                 F = C
@@ -204,7 +204,7 @@ Public Class Form3
                 A = Label2.Size.Width
                 B = Label2.Location.X
 
-                Label2.Location = New Point((B - (A - D)), 12)
+                Label2.Location = New Point(B - (A - D), 12)
             End If
 
             If H > C Then
@@ -214,7 +214,7 @@ Public Class Form3
                 A = Label3.Size.Width
                 B = Label3.Location.X
 
-                Label3.Location = New Point((B - (A - D)), 50)
+                Label3.Location = New Point(B - (A - D), 50)
             End If
         End If
 
@@ -227,7 +227,7 @@ Public Class Form3
         B = Label8.Location.X
 
 
-        Label8.Location = New Point((B - (A - D)), 12)
+        Label8.Location = New Point(B - (A - D), 12)
 
         If Form5.Visible Then
             Form9.Label10.Enabled = True
@@ -270,7 +270,7 @@ Public Class Form3
         A = Label2.Size.Width
         B = Label2.Location.X
 
-        Label2.Location = New Point((B - (A - D)), 12)
+        Label2.Location = New Point(B - (A - D), 12)
 
         H = C
         D = Label3.Size.Width
@@ -278,7 +278,7 @@ Public Class Form3
         A = Label3.Size.Width
         B = Label3.Location.X
 
-        Label3.Location = New Point((B - (A - D)), 50)
+        Label3.Location = New Point(B - (A - D), 50)
     End Sub
 
     Private Sub Form3_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

@@ -89,8 +89,8 @@ Public Class Form5
             ' Only a reading that differs from the one shown is logged. Entries are prepended, so
             ' the newest is first and the header added before the first entry stays at the oldest
             ' end.
-            If (G <> (C * 10)) Then
-                If (listCount3 = 0) Then strList3 = "---------- 8 bit ----------" & strList3
+            If G <> (C * 10) Then
+                If listCount3 = 0 Then strList3 = "---------- 8 bit ----------" & strList3
                 listCount3 = listCount3 + 1
                 strList3 = TimeOfDay & "  -  " & (G / 10) & " " & strList3
             End If
@@ -142,8 +142,8 @@ Public Class Form5
             End If
 
 
-            If (G <> (C * 10)) Then
-                If (listCount3 = 0) Then strList3 = "--------- 10 bit ---------" & strList3
+            If G <> (C * 10) Then
+                If listCount3 = 0 Then strList3 = "--------- 10 bit ---------" & strList3
                 listCount3 = listCount3 + 1
                 strList3 = TimeOfDay & "  -  " & (G / 10) & " " & strList3
             End If

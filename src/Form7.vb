@@ -92,7 +92,7 @@ Public Class Form7
         ' Disabled once the list is shown; the list's title carries the entry count listCount4.
         ShowListToolStripMenuItem.Enabled = False
         Form8.TextBox1.Text = strList4
-        Form8.Text = "List 4 . . . " & CStr(listCount4)
+        Form8.Text = "List 4 . . . " & listCount4
 
     End Sub
 
@@ -111,7 +111,7 @@ Public Class Form7
                     strList4 = "---------- 8 bit ----------" & strList4
                 End If
                 listCount4 = listCount4 + 1
-                strList4 = TimeOfDay & "  -  " & CStr(G / 10) & " " & strList4
+                strList4 = TimeOfDay & "  -  " & G / 10 & " " & strList4
 
             End If
             C = G / 10
@@ -170,7 +170,7 @@ Public Class Form7
                     strList4 = "--------- 10 bit ---------" & strList4
                 End If
                 listCount4 = listCount4 + 1
-                strList4 = TimeOfDay & "  -  " & CStr(G / 10) & " " & strList4
+                strList4 = TimeOfDay & "  -  " & G / 10 & " " & strList4
 
             End If
             C = G / 10
