@@ -232,8 +232,8 @@ Public Class Form3
         If Form5.Visible Then
             Form9.Label10.Enabled = True
             Form9.Label23.Enabled = True
-            ' Form5.G is a tolerance in tenths. For example, C = 5.0 with G = 3 gives limits 4.7
-            ' and 5.3.
+            ' Form5.G is meter 3's reading in tenths. For example, C = 5.0 with G = 3 gives 4.7 and
+            ' 5.3.
             Form9.Label10.Text = ((C * 10) - Form5.G) / 10
             Form9.Label23.Text = ((C * 10) + Form5.G) / 10
         Else
